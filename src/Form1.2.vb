@@ -55,7 +55,7 @@ Partial Public Class Form1
         ' startup do not write into appSettings.
         bootFlag = False
 
-        mode = APP_MODE.APP_INITIAL
+        mode = APP_MODE.MODE_INI
         EnableControl(mode)
 
         ' Ports are scanned at every startup, after the saved port name has been put into the
@@ -142,7 +142,7 @@ Partial Public Class Form1
         ' A new WROOM02 is bound to the port at each connect. The command buttons rely on wr2,
         ' which is only set here.
         wr2 = New WROOM02(SerialPort1)
-        mode = APP_MODE.APP_READY
+        mode = APP_MODE.MODE_OPEN
         EnableControl(mode)
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class Form1
         If SerialPort1.IsOpen() Then
             ' Closing the port keeps the existing wr2 instance.
             SerialPort1.Close()
-            mode = APP_MODE.APP_WAITING
+            mode = APP_MODE.MODE_CLOSE
             EnableControl(mode)
         End If
     End Sub
@@ -299,7 +299,7 @@ Partial Public Class Form1
         lblStatus.Text = "ポート検索終了。" & vbCrLf & lblStatus.Text
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click, Button33.Click
         wr2.ChangeAT()
     End Sub
 
@@ -595,6 +595,9 @@ Partial Public Class Form1
 
     Private Sub Button37_Click(sender As Object, e As EventArgs) Handles Button37.Click
         wr2.SetIoConfig(txtPinNo.Text, txtPinMode.Text, txtPinPull.Text)
+    End Sub
+    Private Sub Button38_Click_1(sender As Object, e As EventArgs) Handles Button38.Click
+        wr2.GetIoConfig(txtReqPin.Text)
     End Sub
     Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button39.Click, Button44.Click, Button47.Click, Button50.Click, Button53.Click, Button56.Click
         ' The pin number comes from the Tag of the clicked button, so each of these buttons needs
