@@ -178,19 +178,21 @@ Partial Public Class Form1
             ' The earlier of "+++" and LF decides which piece is cut next. With "OK\r\n+++", LF at
             ' 3 comes before "+++" at 4, so "OK" is taken first and "+++" on the next pass. With
             ' "+++AT\r\n", "+++" at 0 comes before LF at 5, so "+++" is taken first and "AT\r\n"
-            ' stays in the buffer.
+            ' stays in the buffer. Text before "+++" is taken first as an entry of its own, so
+            ' "AB+++" gives "AB" and then "+++".
             endPosSub = DataStr.IndexOf("+++")
             endPosLF = DataStr.IndexOf(vbLf)
             If (endPosSub >= 0) And (endPosLF >= 0) Then
                 If endPosSub < endPosLF Then
                     endpos = endPosSub
-                    lineStr = DataStr.Substring(endpos, 3)
+                    If endpos = 0 Then endpos = 3
+                    lineStr = DataStr.Substring(0, endpos)
                     lineStr = lineStr.Replace(vbCr, "")
                     lineStr = lineStr.Replace(vbLf, "")
                     ' Entries are put in front of copyStr, so the newest line ends up at the top,
                     ' matching how DisplayText puts the whole block in front of the old text.
                     copyStr = Now.ToString & "受信:" & vbTab & vbTab & lineStr & vbCrLf & copyStr
-                    DataStr = DataStr.Substring(endpos + 3)
+                    DataStr = DataStr.Substring(endpos)
                 Else
                     endpos = endPosLF
                     lineStr = DataStr.Substring(0, endpos + 1)
@@ -201,11 +203,12 @@ Partial Public Class Form1
                 End If
             ElseIf endPosSub >= 0 Then
                 endpos = endPosSub
-                lineStr = DataStr.Substring(endpos, 3)
+                If endpos = 0 Then endpos = 3
+                lineStr = DataStr.Substring(0, endpos)
                 lineStr = lineStr.Replace(vbCr, "")
                 lineStr = lineStr.Replace(vbLf, "")
                 copyStr = Now.ToString & "受信:" & vbTab & vbTab & lineStr & vbCrLf & copyStr
-                DataStr = DataStr.Substring(endpos + 3)
+                DataStr = DataStr.Substring(endpos)
             ElseIf endPosLF >= 0 Then
                 endpos = endPosLF
                 lineStr = DataStr.Substring(0, endpos + 1)

@@ -14,6 +14,11 @@ Public Class RuleTests
             Assert.Equal("+++", s.Entries()(1))
             ' 改行のないデータ
             Assert.Equal("ready", s.Reply(Sub() port.Write("ready"), "ready"))
+            ' "+++" の前の文字は、改行があってもなくても先に一行になる
+            Assert.Equal("CD", s.Reply(Sub() port.Write("AB+++CD" & vbCrLf), "CD"))
+            Assert.Equal({"CD", "+++", "AB"}, s.Entries().Take(3))
+            Assert.Equal("+++", s.Reply(Sub() port.Write("XY+++"), "+++"))
+            Assert.Equal("XY", s.Entries()(1))
         End Using
     End Sub
 
