@@ -134,7 +134,7 @@ Partial Public Class Form1
 
         Try
             SerialPort1.Open()
-        Catch ex As System.IO.IOException
+        Catch ex As Exception When TypeOf ex Is System.IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
             MessageBox.Show(SerialPort1.PortName & "は、使用できませんでした。")
             Exit Sub
         End Try
@@ -390,7 +390,8 @@ Partial Public Class Form1
             s = CmbStop.Text
         End If
 
-        ' Any text other than "1", "1.5" or "2" gives StopBits.None.
+        ' Any text other than "1", "1.5" or "2" gives StopBits.One; a serial port does not accept
+        ' StopBits.None.
         If s.Equals("1") Then
             stopVal = IO.Ports.StopBits.One
         ElseIf s.Equals("1.5") Then
@@ -398,7 +399,7 @@ Partial Public Class Form1
         ElseIf s.Equals("2") Then
             stopVal = IO.Ports.StopBits.Two
         Else
-            stopVal = IO.Ports.StopBits.None
+            stopVal = IO.Ports.StopBits.One
         End If
         Return stopVal
     End Function

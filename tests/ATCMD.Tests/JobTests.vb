@@ -43,7 +43,10 @@ Public Class JobTests
             Assert.False(s.Form.SerialPort1.IsOpen)
             Assert.False(s.Form.TabControl1.Enabled)
             Assert.False(s.Form.Button23.Enabled)
+            ' ストップビットが空なら 1 で開く
+            s.Form.CmbStop.SelectedIndex = -1
             s.Connect()
+            Assert.Equal(IO.Ports.StopBits.One, s.Form.SerialPort1.StopBits)
             Assert.Equal("AT", s.Reply(s.Form.Button23, "AT"))
         End Using
     End Sub
