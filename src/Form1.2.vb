@@ -244,9 +244,9 @@ Partial Public Class Form1
             ' デリゲート用のメソッドを呼び出し
             Dim dd As New DisplayTextDelegate(AddressOf DisplayText)
 
-            ' Invoke moves the text update onto the UI thread and blocks this worker thread until
-            ' the update is done.
-            Me.Invoke(dd, lblStatus, copyStr)
+            ' BeginInvoke queues the text update on the UI thread without waiting for it, so Close
+            ' on the UI thread, which waits for this worker thread, cannot deadlock.
+            Me.BeginInvoke(dd, lblStatus, copyStr)
         End If
 
 
