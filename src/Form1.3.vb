@@ -316,14 +316,19 @@ Partial Public Class Form1
         '送信する文字列と終了文字を追加
         ns.WriteTimeout = 10000
 
-        ' SendMsg is shared by the writers of all connected clients. The first writer that sees it
-        ' sends it and then clears it.
+        ' SendMsg is shared by the writers of all connected clients. The first writer that takes it
+        ' sends it; taking and clearing are one step, so text queued meanwhile is not lost.
         Do
-            If SendMsg.Length > 0 Then
+            Dim msg As String = Interlocked.Exchange(Of String)(SendMsg, "")
+            If msg.Length > 0 Then
                 ' The LF added here matches the reader's rule that a message ends at LF.
-                Dim sendBytes As Byte() = enc.GetBytes(SendMsg & ControlChars.Lf)
-                ns.Write(sendBytes, 0, sendBytes.Length)
-                SendMsg = ""
+                Dim sendBytes As Byte() = enc.GetBytes(msg & ControlChars.Lf)
+                Try
+                    ns.Write(sendBytes, 0, sendBytes.Length)
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ObjectDisposedException
+                    ' 切断された
+                    Exit Do
+                End Try
             End If
         Loop While LoopFlag = True AndAlso (LoopFlag And client.Connected)
 
