@@ -8,7 +8,7 @@ Partial Public Class Form1
     Private DataStr As String = ""
     Private bootFlag As Boolean = True
     Private SendMsg As String = ""
-    Private mode As Integer = 0
+    Private mode As APP_MODE = APP_MODE.MODE_INI
     Private appSettings As SettingsClass = New SettingsClass()
     Private fileName As String = "settings.cfg"
 
@@ -17,7 +17,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.Text = "ＡＴコマンドツール Ver 0.01"
+        Me.Text = FormString & " " & VerString
         Me.Show()
 
         Dim xmlSerial As System.Xml.Serialization.XmlSerializer
