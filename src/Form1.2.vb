@@ -255,15 +255,13 @@ Partial Public Class Form1
     ''' <summary>デリゲート用のメソッド</summary>
     Private Sub DisplayText(ByVal lbl As Object, ByVal strDisp As String)
         ' Only a TextBox target is updated; any other type passed in is ignored.
-        If IsNothing(TryCast(lbl, TextBox)) = False Then
-            lbl = TryCast(lbl, TextBox)
+        If TypeOf lbl Is TextBox Then
             lbl.Text = strDisp + lbl.Text
         End If
     End Sub
 
     ''' <summary>ポート数を調べる</summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim myPort As IO.Ports.SerialPort = SerialPort1
         Dim comName As String
 
         cmbPortNames.Items.Clear()
@@ -277,8 +275,8 @@ Partial Public Class Form1
         For cnt = 1 To 30
             comName = "COM" & cnt.ToString
             Try
-                myPort.PortName = comName
-                myPort.Open()
+                SerialPort1.PortName = comName
+                SerialPort1.Open()
                 lblStatus.Text = comName & "は,使用可能です。" & vbCrLf & lblStatus.Text
                 ' DoEvents lets the status text repaint while the 30 ports are tried one by one.
                 Application.DoEvents()
@@ -288,8 +286,8 @@ Partial Public Class Form1
             Finally
                 ' Each probed port is closed again, so SerialPort1 is never left open after the
                 ' scan.
-                If myPort.IsOpen() Then
-                    myPort.Close()
+                If SerialPort1.IsOpen() Then
+                    SerialPort1.Close()
                 End If
             End Try
         Next
