@@ -330,7 +330,7 @@ Partial Public Class Form1
                     Exit Do
                 End Try
             End If
-        Loop While LoopFlag = True AndAlso (LoopFlag And client.Connected)
+        Loop While LoopFlag AndAlso client.Connected
 
         '閉じる
         ns.Close()
