@@ -624,7 +624,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Button62_Click(sender As Object, e As EventArgs) Handles Button62.Click, Button61.Click, Button60.Click, Button59.Click, Button58.Click, Button57.Click
         Dim btn As Button = TryCast(sender, Button)
-        wr2.SetIoDir(btn.Tag, WROOM02.DIR_VALUE.DIR_INPUT)
+        wr2.SetIODir(btn.Tag, WROOM02.DIR_VALUE.DIR_INPUT)
 
     End Sub
 
@@ -750,8 +750,8 @@ Partial Public Class Form1
                 flow = WROOM02.FLOW_MODE.NOFLOW
         End Select
 
-        ' The only difference from Button16_Click_1 is this call, setSerialConf.
-        wr2.setSerialConf(baud, data, stop_bit, parity, flow)
+        ' The only difference from Button16_Click_1 is this call, SetSerialConf.
+        wr2.SetSerialConf(baud, data, stop_bit, parity, flow)
     End Sub
 
     Private Sub Button75_Click(sender As Object, e As EventArgs) Handles Button75.Click
