@@ -598,10 +598,10 @@ Partial Public Class Form1
     Private Sub Button37_Click(sender As Object, e As EventArgs) Handles Button37.Click
         wr2.SetIoConfig(txtPinNo.Text, txtPinMode.Text, txtPinPull.Text)
     End Sub
-    Private Sub Button38_Click_1(sender As Object, e As EventArgs) Handles Button38.Click
+    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button38.Click
         wr2.GetIoConfig(txtReqPin.Text)
     End Sub
-    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button39.Click, Button44.Click, Button47.Click, Button50.Click, Button53.Click, Button56.Click
+    Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click, Button44.Click, Button47.Click, Button50.Click, Button53.Click, Button56.Click
         ' The pin number comes from the Tag of the clicked button, so each of these buttons needs
         ' its pin in Tag.
         Dim btn As Button = TryCast(sender, Button)
